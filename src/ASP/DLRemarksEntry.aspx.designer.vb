@@ -7,45 +7,7 @@ Namespace ASP
 <System.Runtime.CompilerServices.CompilerGlobalScope()>
 Partial Public Class insurance_dlremarksentry_aspx
     Inherits Global.Insurance_DLRemarksEntry
-
-    '''<summary>ScriptManager2 control.</summary>
-    Protected WithEvents ScriptManager2 As Global.System.Web.UI.ScriptManager
-
-    '''<summary>updateProgress1 control.</summary>
-    Protected WithEvents updateProgress1 As Global.System.Web.UI.UpdateProgress
-
-    '''<summary>hdnMtbslno control.</summary>
-    Protected WithEvents hdnMtbslno As Global.System.Web.UI.HtmlControls.HtmlInputHidden
-
-    '''<summary>spnCeil control.</summary>
-    Protected WithEvents spnCeil As Global.System.Web.UI.HtmlControls.HtmlGenericControl
-
-    '''<summary>lblCeil control.</summary>
-    Protected WithEvents lblCeil As Global.System.Web.UI.HtmlControls.HtmlGenericControl
-
-    '''<summary>Spnrefdoctor control.</summary>
-    Protected WithEvents Spnrefdoctor As Global.System.Web.UI.HtmlControls.HtmlGenericControl
-
-    '''<summary>ddlreqdoctor control.</summary>
-    Protected WithEvents ddlreqdoctor As Global.System.Web.UI.WebControls.DropDownList
-
-    '''<summary>btnrefdoctor control.</summary>
-    Protected WithEvents btnrefdoctor As Global.System.Web.UI.HtmlControls.HtmlInputButton
-
-    '''<summary>hdnreqdoctor control.</summary>
-    Protected WithEvents hdnreqdoctor As Global.System.Web.UI.HtmlControls.HtmlInputHidden
-
-    '''<summary>divrefdoctor control.</summary>
-    Protected WithEvents divrefdoctor As Global.System.Web.UI.HtmlControls.HtmlGenericControl
-
-    '''<summary>lblCatSelection control.</summary>
-    Protected WithEvents lblCatSelection As Global.System.Web.UI.HtmlControls.HtmlGenericControl
-
-    '''<summary>txtCatSelection control.</summary>
-    Protected WithEvents txtCatSelection As Global.System.Web.UI.HtmlControls.HtmlInputText
-
-    '''<summary>DivCatSelection control.</summary>
-    Protected WithEvents DivCatSelection As Global.System.Web.UI.HtmlControls.HtmlGenericControl
+    Implements System.Web.SessionState.IRequiresSessionState
 
     Private Shared __initialized As Boolean
 
