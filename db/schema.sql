@@ -45,7 +45,7 @@ CREATE TABLE op_lines (
     lab_sample_gen varchar(5),
     remarks        varchar(1000),
     modifier       varchar(1000),
-    op_ceiling     numeric(14,3)
+    op_ceiling     numeric(14,3) NOT NULL DEFAULT 0
 );
 
 CREATE TABLE ip_lines (
