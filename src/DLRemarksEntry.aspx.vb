@@ -17,7 +17,7 @@ Partial Class Insurance_DLRemarksEntry
     Dim _genFun As New GenFunction
     ''' <summary>
     ''' A new page instance handles each request, so flag starts at 0 on every postback. It becomes
-    ''' 1 when at least one row save returns True.
+    ''' 1 when at least one row save returns True, and 0 again when a row save raises an exception.
     ''' </summary>
     Dim flag As Integer
 #End Region
@@ -301,8 +301,8 @@ Partial Class Insurance_DLRemarksEntry
                     ' btnrefdoctor_ServerClick writes both.
                     Dim remreqdoctor As String = DirectCast(.Items(cnt).FindControl("hdnreqdoctor"), HtmlInputHidden).Value
                     ' Rows are saved one at a time. If an exception is raised partway through, the
-                    ' earlier rows stay saved, and flag may already be 1, so "Data Saved" is still
-                    ' shown.
+                    ' earlier rows stay saved, and the catch clears flag and tells the user that not
+                    ' all rows were saved.
                     chkapp = objdgrm.SaveOPRemarks(type, OPSerial, Trim(remarks), Trim(modifier), PdCode, ModuleNo, ApprovalCode, ToothNo, procdesc, Nothing, remreqdoctor)
                     If chkapp = True Then
                         flag = 1
@@ -312,6 +312,8 @@ Partial Class Insurance_DLRemarksEntry
             End With
 
         Catch ex As Exception
+            flag = 0
+            Me.RunScript("ShowError('Error','Not all rows were saved');", True)
             _genFun.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & System.Web.HttpContext.Current.Request.RawUrl, ex, "", "")
         End Try
     End Sub
@@ -364,6 +366,8 @@ Partial Class Insurance_DLRemarksEntry
 
 
         Catch ex As Exception
+            flag = 0
+            Me.RunScript("ShowError('Error','Not all rows were saved');", True)
             _genFun.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & System.Web.HttpContext.Current.Request.RawUrl, ex, "", "")
         End Try
     End Sub
@@ -374,8 +378,8 @@ Partial Class Insurance_DLRemarksEntry
         If Request("CallEntry") = "OPRemarks" Then
             SaveOPRemarks()
 
-            ' The message and reload happen only if some row saved. The reload rebinds the
-            ' repeater from stored data, replacing the posted values.
+            ' The message and reload happen only if some row saved and none failed. The reload
+            ' rebinds the repeater from stored data, replacing the posted values.
             If flag = 1 Then
                 Me.RunScript("ShowError('Info','Data Saved');", True)
                 GetOPRemarksEntry()

@@ -92,6 +92,11 @@ Public Class PageTests
             "RptrOPDiagnoRemarks$ctl01$txtOPToothNo", "11", "RptrOPDiagnoRemarks$ctl01$txtOPApprovalCode", "APP1")
         Assert.Contains("Data Saved", answer)
         Assert.Equal("seen|25|APP1|11", Run("SELECT concat_ws('|', remarks, modifier, approval_code, tooth_no) FROM op_lines WHERE slno = 1"))
+        ' Row 1 saves, row 2's approval code is longer than its column: the user is told, not "Data Saved".
+        Dim failed As String = PostBack(OPPage, answer, "btnSettingSave", "RptrOPDiagnoRemarks$ctl01$txtOPRemarks", "again",
+            "RptrOPDiagnoRemarks$ctl02$txtOPApprovalCode", New String("A"c, 30))
+        Assert.DoesNotContain("Data Saved", failed)
+        Assert.Contains("ShowError('Error','Not all rows were saved');", failed)
     End Sub
 
     <Fact>
@@ -103,6 +108,10 @@ Public Class PageTests
             "RptrIPDiagnoRemarks$ctl01$txtCptcode", "27130")
         Assert.Contains("Data Saved", answer)
         Assert.Equal("seen|25|APP1|11|27130", Run("SELECT concat_ws('|', remarks, modifier, approval_code, tooth_no, cpt_code) FROM ip_lines WHERE slno = 2"))
+        Dim failed As String = PostBack(IPPage, answer, "btnSettingSave", "RptrIPDiagnoRemarks$ctl01$txtIPRemarks", "again",
+            "RptrIPDiagnoRemarks$ctl02$txtIPApprovalCode", New String("A"c, 30))
+        Assert.DoesNotContain("Data Saved", failed)
+        Assert.Contains("ShowError('Error','Not all rows were saved');", failed)
     End Sub
 
     <Theory>
