@@ -172,9 +172,9 @@ Partial Class Insurance_DLRemarksEntry
 
                             ' Row cnt of dt is read for repeater item cnt, so the table bound at
                             ' 306 must stay in the same order and be the same filtered copy.
-                            ' Setting a SelectedValue that is not in the list raises an exception,
-                            ' and the catch then skips the remaining rows.
-                            If dt.Rows(cnt)("docode").ToString() <> "" Then
+                            ' A code that is not in the list is not selected, since setting it as
+                            ' SelectedValue would raise an exception and skip the remaining rows.
+                            If dt.Rows(cnt)("docode").ToString() <> "" AndAlso ddlreqdoc.Items.FindByValue(dt.Rows(cnt)("docode").ToString()) IsNot Nothing Then
                                 ddlreqdoc.SelectedValue = dt.Rows(cnt)("docode").ToString()
                             End If
 
@@ -247,9 +247,9 @@ Partial Class Insurance_DLRemarksEntry
                             ddlreqdoc.Items.Insert(0, "Select")
 
                             ' This is the same index alignment as the OP list, and it depends on
-                            ' the merged row order. A docode missing from the doctor list raises
-                            ' an exception here, and the catch stops the loop.
-                            If dt.Rows(cnt)("docode").ToString() <> "" Then
+                            ' the merged row order. A docode missing from the doctor list is not
+                            ' selected, as in the OP list.
+                            If dt.Rows(cnt)("docode").ToString() <> "" AndAlso ddlreqdoc.Items.FindByValue(dt.Rows(cnt)("docode").ToString()) IsNot Nothing Then
                                 ddlreqdoc.SelectedValue = dt.Rows(cnt)("docode").ToString()
                             End If
 
