@@ -12,22 +12,17 @@ Partial Public Class insurance_dlremarksentry_aspx
 
     <DebuggerNonUserCode()>
     Private Function __BuildControl__control115() As DropDownList
-        Dim result As DropDownList
         Dim dropDown As DropDownList = New DropDownList()
         dropDown.ApplyStyleSheetSkin(Me)
         dropDown.ID = "ddlreqdoc"
         dropDown.Visible = False
-        Dim sizedList As DropDownList = dropDown
-        Dim listWidth As Unit = New Unit(98.0R, UnitType.Percentage)
-        sizedList.Width = listWidth
+        dropDown.Width = New Unit(98.0R, UnitType.Percentage)
         __BuildControl__control116(dropDown.Items)
-        result = dropDown
-        Return result
+        Return dropDown
     End Function
 
     <DebuggerNonUserCode()>
     Private Function __BuildControl__control114() As HtmlTableCell
-        Dim result As HtmlTableCell
         Dim cell As HtmlTableCell = New HtmlTableCell("td")
         cell.TemplateControl = Me
         cell.ID = "tdreqdoctor"
@@ -39,8 +34,7 @@ Partial Public Class insurance_dlremarksentry_aspx
         doctorList = __BuildControl__control115()
         parser.AddParsedSubObject(doctorList)
         parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                                                    " & vbCrLf & "                                                </div>" & vbCrLf & "                                            "))
-        result = cell
-        Return result
+        Return cell
     End Function
 
     <DebuggerNonUserCode()>
@@ -188,20 +182,17 @@ Partial Public Class insurance_dlremarksentry_aspx
 
     <DebuggerNonUserCode()>
     Private Function __BuildControlRptrIPDiagnoRemarks() As Repeater
-        Dim result As Repeater
         Dim repeater As Repeater = New Repeater()
         RptrIPDiagnoRemarks = repeater
         repeater.HeaderTemplate = New CompiledTemplateBuilder(New BuildTemplateMethod(AddressOf __BuildControl__control65))
         repeater.ItemTemplate = New CompiledTemplateBuilder(New BuildTemplateMethod(AddressOf __BuildControl__control70))
         repeater.FooterTemplate = New CompiledTemplateBuilder(New BuildTemplateMethod(AddressOf __BuildControl__control118))
         repeater.ID = "RptrIPDiagnoRemarks"
-        result = repeater
-        Return result
+        Return repeater
     End Function
 
     <DebuggerNonUserCode()>
     Private Function __BuildControldivItemSelection() As HtmlGenericControl
-        Dim result As HtmlGenericControl
         Dim div As HtmlGenericControl = New HtmlGenericControl("div")
         divItemSelection = div
         div.TemplateControl = Me
@@ -230,13 +221,11 @@ Partial Public Class insurance_dlremarksentry_aspx
         ipRepeater = __BuildControlRptrIPDiagnoRemarks()
         parser.AddParsedSubObject(ipRepeater)
         parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                            </div>" & vbCrLf & "                            <div class=""Clear"">" & vbCrLf & "                            </div>" & vbCrLf & vbCrLf & "                        "))
-        result = div
-        Return result
+        Return div
     End Function
 
     <DebuggerNonUserCode()>
     Private Function __BuildControlbtnSettingSave() As HtmlInputButton
-        Dim result As HtmlInputButton
         Dim button As HtmlInputButton = New HtmlInputButton()
         btnSettingSave = button
         button.TemplateControl = Me
@@ -246,8 +235,7 @@ Partial Public Class insurance_dlremarksentry_aspx
         DirectCast(button, IAttributeAccessor).SetAttribute("style", "height: 30px; width: 100px;float:right;")
         DirectCast(button, IAttributeAccessor).SetAttribute("title", "Save")
         button.Value = "Save [Alt+S]"
-        result = button
-        Return result
+        Return button
     End Function
 
     <DebuggerNonUserCode()>
@@ -270,29 +258,24 @@ Partial Public Class insurance_dlremarksentry_aspx
 
     <DebuggerNonUserCode()>
     Private Function __BuildControlUpdatePanel1() As UpdatePanel
-        Dim result As UpdatePanel
         Dim panel As UpdatePanel = New UpdatePanel()
         UpdatePanel1 = panel
         panel.ContentTemplate = New CompiledTemplateBuilder(New BuildTemplateMethod(AddressOf __BuildControl__control9))
         panel.ID = "UpdatePanel1"
-        result = panel
-        Return result
+        Return panel
     End Function
 
     <DebuggerNonUserCode()>
     Private Function __BuildControlhdnDecimal() As HtmlInputHidden
-        Dim result As HtmlInputHidden
         Dim hidden As HtmlInputHidden = New HtmlInputHidden()
         hdnDecimal = hidden
         hidden.ID = "hdnDecimal"
         DirectCast(hidden, IAttributeAccessor).SetAttribute("type", "hidden")
-        result = hidden
-        Return result
+        Return hidden
     End Function
 
     <DebuggerNonUserCode()>
     Private Function __BuildControlform1() As HtmlForm
-        Dim result As HtmlForm
         Dim form As HtmlForm = New HtmlForm()
         form1 = form
         form.ID = "form1"
@@ -314,8 +297,7 @@ Partial Public Class insurance_dlremarksentry_aspx
         decimalHidden = __BuildControlhdnDecimal()
         parser.AddParsedSubObject(decimalHidden)
         parser.AddParsedSubObject(New LiteralControl(vbCrLf & "    "))
-        result = form
-        Return result
+        Return form
     End Function
 
     <DebuggerNonUserCode()>
@@ -344,8 +326,7 @@ Partial Public Class insurance_dlremarksentry_aspx
 
     <DebuggerNonUserCode()>
     Public Overrides Function GetTypeHashCode() As Integer
-        Dim hash As Integer = -965926924
-        Return hash
+        Return -965926924
     End Function
 
     <DebuggerNonUserCode()>
@@ -362,8 +343,7 @@ Friend Class FastObjectFactory_app_web_dlremarksentry_aspx_9c164dc4
     End Sub
 
     Public Shared Function Create_ASP_insurance_dlremarksentry_aspx() As Object
-        Dim page As Object = New Global.ASP.insurance_dlremarksentry_aspx()
-        Return page
+        Return New Global.ASP.insurance_dlremarksentry_aspx()
     End Function
 End Class
 End Namespace

@@ -183,7 +183,7 @@ Namespace ASP
             ' This bound literal is added as the textarea's only child, so the tooth number
             ' becomes its initial content.
             Dim __child As DataBoundLiteralControl = Me.__BuildControl__control51()
-            Dim __parser As IParserAccessor = CType(__ctrl, IParserAccessor)
+            Dim __parser As IParserAccessor = __ctrl
             __parser.AddParsedSubObject(__child)
             Return __ctrl
         End Function
@@ -285,7 +285,7 @@ Namespace ASP
             ' The "A" marker starts hidden through its inline style and renders in every row.
             ' Revealing it is left to whatever changes that style.
             CType(__ctrl, IAttributeAccessor).SetAttribute("Style", "display: none")
-            Dim __parser As IParserAccessor = CType(__ctrl, IParserAccessor)
+            Dim __parser As IParserAccessor = __ctrl
             __parser.AddParsedSubObject(New LiteralControl("A"))
             Return __ctrl
         End Function
@@ -322,7 +322,7 @@ Namespace ASP
             CType(__ctrl, IAttributeAccessor).SetAttribute("style", "width: 80%; height: 25px; white-space: nowrap;")
             ' The encoded remarks become the textarea's initial content.
             Dim __child As DataBoundLiteralControl = Me.__BuildControl__control57()
-            Dim __parser As IParserAccessor = CType(__ctrl, IParserAccessor)
+            Dim __parser As IParserAccessor = __ctrl
             __parser.AddParsedSubObject(__child)
             Return __ctrl
         End Function
