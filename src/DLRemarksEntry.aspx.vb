@@ -45,8 +45,8 @@ Partial Class Insurance_DLRemarksEntry
             Dim _objhospital As New HospitalSettingsDto
             Dim settings As New SettingsBLL
             _objhospital = settings.GetHospitalSettings()
-            ' HospitalDecimal must convert to an integer because of CInt at 290. For example, 2
-            ' gives two decimal places.
+            ' HospitalDecimal must convert to an integer because the amounts are formatted with
+            ' CInt(hdnDecimal.Value). For example, 2 gives two decimal places.
             hdnDecimal.Value = _objhospital.HospitalDecimal
 
             Dim reqdoctor As String = obj.GetReqDoctorflag()
@@ -80,8 +80,8 @@ Partial Class Insurance_DLRemarksEntry
             Script = "$(document).ready(function() {   " + Script + "});"
         End If
         ' The key is the time to the second plus a random fraction. This keeps two blocks
-        ' registered in the same request, such as 507 and 509, from sharing a key and being
-        ' dropped as duplicates.
+        ' registered in the same request, such as "Data Saved" and "load();" after a save, from
+        ' sharing a key and being dropped as duplicates.
         ScriptManager.RegisterClientScriptBlock(Me, Me.GetType(), DateTime.Now.ToString("yyyyMMddHHmmss") & Rnd(1500), Script, True)
 
     End Sub
@@ -136,7 +136,8 @@ Partial Class Insurance_DLRemarksEntry
                 ' Only rows with claim above zero are kept.
                 dt.DefaultView.RowFilter = "claim > 0 "
                 ' ToTable is needed so that dt itself holds only the filtered rows. Otherwise the
-                ' row indices used at 330 would not line up with the repeater items.
+                ' row indices read in the doctor loop below would not line up with the repeater
+                ' items.
                 dt = dt.DefaultView.ToTable
             End If
 
@@ -170,8 +171,9 @@ Partial Class Insurance_DLRemarksEntry
                             ' is inserted after binding so that it is always first.
                             ddlreqdoc.Items.Insert(0, "Select")
 
-                            ' Row cnt of dt is read for repeater item cnt, so the table bound at
-                            ' 306 must stay in the same order and be the same filtered copy.
+                            ' Row cnt of dt is read for repeater item cnt, so the table bound to
+                            ' the repeater above must stay in the same order and be the same
+                            ' filtered copy.
                             ' A code that is not in the list is not selected, since setting it as
                             ' SelectedValue would raise an exception and skip the remaining rows.
                             If dt.Rows(cnt)("docode").ToString() <> "" AndAlso ddlreqdoc.Items.FindByValue(dt.Rows(cnt)("docode").ToString()) IsNot Nothing Then
@@ -469,8 +471,8 @@ Partial Class Insurance_DLRemarksEntry
             hdnprocType1 = CType(e.Item.FindControl("hdnOPApprovalCode"), HtmlInputHidden)
             hdnDlgResult = CType(e.Item.FindControl("hdnOPLabResult"), HtmlInputHidden)
             hdnRdlgResult = CType(e.Item.FindControl("hdnOPRadioResult"), HtmlInputHidden)
-            ' The item cell is hidden under the same condition as the header cell at 688, so the
-            ' columns stay aligned.
+            ' The item cell is hidden under the same condition as the header cell at the end of
+            ' this handler, so the columns stay aligned.
             If hdnreqdoctor.Value <> "Y" Then
                 e.Item.FindControl("tdreqdoctor").Visible = False
             End If
@@ -513,9 +515,9 @@ Partial Class Insurance_DLRemarksEntry
             PdCode = (CType(e.Item.FindControl("hdnOPItem"), HtmlInputHidden).Value)
             Dim soserial As String = (CType(e.Item.FindControl("hdnOPSerial"), HtmlInputHidden).Value)
 
-            ' This block runs after the one at 594, and where it sets Visible it overrides that
-            ' choice. If lab is not Y, B or N, or LabResult is neither Y nor N, the earlier
-            ' decision stands.
+            ' This block runs after the ProcType check above, and where it sets Visible it
+            ' overrides that choice. If lab is not Y, B or N, or LabResult is neither Y nor N, the
+            ' earlier decision stands.
             If lab = "Y" Then
 
                 If LabResult = "N" Then
