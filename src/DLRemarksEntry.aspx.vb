@@ -1,7 +1,5 @@
 Imports System.Data.SqlClient
 Imports System.Web.Profile
-Imports System.EventArgs
-Imports System.Object
 Imports System.Math
 Imports Cylaza.Mediware.CAS.Domain
 Imports System.Web.UI
@@ -42,7 +40,7 @@ Partial Class Insurance_DLRemarksEntry
             ' The session is checked before any settings or claim data are read.
             _genFun.CheckSession()
 
-            Dim _objhospital As New HospitalSettingsDto
+            Dim _objhospital As HospitalSettingsDto
             Dim settings As New SettingsBLL
             _objhospital = settings.GetHospitalSettings()
             ' HospitalDecimal must convert to an integer because the amounts are formatted with
@@ -89,7 +87,7 @@ Partial Class Insurance_DLRemarksEntry
     ''' The header list always has "Select" at index 0, even when no doctors are returned.
     ''' </summary>
     Private Sub GetReqDoctor()
-        Dim dtdoc As New DataTable
+        Dim dtdoc As DataTable
         Dim objdoc As New DiagnoLinkBLL
 
         dtdoc = objdoc.GetReqDoctor()
@@ -103,7 +101,7 @@ Partial Class Insurance_DLRemarksEntry
 
     End Sub
     Private Sub GetOPRemarksEntry()
-        Dim dt As New DataTable
+        Dim dt As DataTable
         Dim objdgrm As New DiagnoLinkBLL
         Try
 
@@ -155,8 +153,7 @@ Partial Class Insurance_DLRemarksEntry
                         ' editable doctor dropdown on their row.
                         Dim dptype As String = objdgrm.GetReqDoctordptype(hdndoctor)
                         If dptype = "P" Then
-                            Dim dtdoc As New DataTable
-                            dtdoc = objdgrm.GetReqDoctor()
+                            Dim dtdoc As DataTable = objdgrm.GetReqDoctor()
                             ddlreqdoc.Visible = True
                             If dtdoc.Rows.Count > 0 Then
 
@@ -199,8 +196,8 @@ Partial Class Insurance_DLRemarksEntry
         End Try
     End Sub
     Private Sub GetIPRemarksEntry()
-        Dim dt As New DataTable
-        Dim dtgrid2 As New DataTable
+        Dim dt As DataTable
+        Dim dtgrid2 As DataTable
         Dim objdgrm As New DiagnoLinkBLL
 
 
@@ -234,8 +231,7 @@ Partial Class Insurance_DLRemarksEntry
                         Dim ddlreqdoc As DropDownList = DirectCast(RptrIPDiagnoRemarks.Items(cnt).FindControl("ddlreqdoc"), DropDownList)
                         Dim dptype As String = objdgrm.GetReqDoctordptype(hdndoctor)
                         If dptype = "P" Then
-                            Dim dtdoc As New DataTable
-                            dtdoc = objdgrm.GetReqDoctor()
+                            Dim dtdoc As DataTable = objdgrm.GetReqDoctor()
                             ddlreqdoc.Visible = True
                             If dtdoc.Rows.Count > 0 Then
 
@@ -270,9 +266,7 @@ Partial Class Insurance_DLRemarksEntry
         End Try
     End Sub
     Private Sub SaveOPRemarks()
-        Dim dt As New DataTable
         Dim objdgrm As New DiagnoLinkBLL
-        Dim Replys As String
         Dim chkapp As Boolean
 
         ' pt_no, Module and ModuleNo must be present, otherwise ToString raises an exception
@@ -280,7 +274,6 @@ Partial Class Insurance_DLRemarksEntry
         Dim ptnno_ As String = Request("pt_no").ToString()
         Dim Module_ As String = Request("Module").ToString()
         Dim ModuleNo As String = Request("ModuleNo").ToString()
-        Replys = ""
         chkapp = False
         Try
 
@@ -320,9 +313,7 @@ Partial Class Insurance_DLRemarksEntry
         End Try
     End Sub
     Private Sub SaveIPRemarks()
-        Dim dt As New DataTable
         Dim objdgrm As New DiagnoLinkBLL
-        Dim Replys As String
         Dim chkapp As Boolean
 
         ' pt_no, IpNo and ModuleNo must be present, otherwise ToString raises an exception outside
@@ -330,7 +321,6 @@ Partial Class Insurance_DLRemarksEntry
         Dim ptnno_ As String = Request("pt_no").ToString()
         Dim ipno_ As String = Request("IpNo").ToString()
         Dim ModuleNo As String = Request("ModuleNo").ToString()
-        Replys = ""
         chkapp = False
 
         Try
@@ -402,14 +392,6 @@ Partial Class Insurance_DLRemarksEntry
 
     Protected Sub RptrOPDiagnoRemarks_ItemCommand(source As Object, e As RepeaterCommandEventArgs) Handles RptrOPDiagnoRemarks.ItemCommand
         Dim ItemIndex As Integer = e.Item.ItemIndex
-        Dim mydt As New DataTable
-        Dim count As Integer = 0
-        Dim i As Integer = 0
-        Dim c As New GenFunction
-        Dim objSBL As New IpDiagnosisBLL
-        Dim obj As New DiagnosisBLL
-        Dim _genFun As New GenFunction
-        ItemIndex = e.Item.ItemIndex
         ViewState("Added") = ""
 
         Select Case e.CommandName
@@ -423,8 +405,6 @@ Partial Class Insurance_DLRemarksEntry
                     SerialNo = DirectCast(.Items(ItemIndex).FindControl("hdnOPSerial"), HtmlInputHidden).Value
                     ItemCode = DirectCast(.Items(ItemIndex).FindControl("hdnOPItem"), HtmlInputHidden).Value
                 End With
-                Url = ""
-                modes = ""
                 modes = "P"
                 ' Only LAB and RADIOLOGY rows open a preview. Other procedure types do nothing.
                 If DirectCast(RptrOPDiagnoRemarks.Items(ItemIndex).FindControl("hdnOPProcType"), HtmlInputHidden).Value = "LAB" Then
@@ -445,13 +425,11 @@ Partial Class Insurance_DLRemarksEntry
 
     Protected Sub RptrOPDiagnoRemarks_ItemDataBound(sender As Object, e As System.Web.UI.WebControls.RepeaterItemEventArgs) Handles RptrOPDiagnoRemarks.ItemDataBound
         Dim objdgrm As New DiagnoLinkBLL
-        Dim hdnprocType As New HtmlInputHidden
-        Dim hdnprocType1 As New HtmlInputHidden
-        Dim hdnDlgResult As New HtmlInputHidden
-        Dim hdnRdlgResult As New HtmlInputHidden
-        Dim dt As New DataTable
+        Dim hdnprocType As HtmlInputHidden
+        Dim hdnDlgResult As HtmlInputHidden
+        Dim hdnRdlgResult As HtmlInputHidden
         Dim objemr As New EClaimBLL
-        Dim dtgrid As New DataTable
+        Dim dtgrid As DataTable
 
         If e.Item.ItemType = ListItemType.Item Or e.Item.ItemType = ListItemType.AlternatingItem Then
             Dim dtapp As String
@@ -468,7 +446,6 @@ Partial Class Insurance_DLRemarksEntry
                 End If
             End If
             hdnprocType = CType(e.Item.FindControl("hdnOPProcType"), HtmlInputHidden)
-            hdnprocType1 = CType(e.Item.FindControl("hdnOPApprovalCode"), HtmlInputHidden)
             hdnDlgResult = CType(e.Item.FindControl("hdnOPLabResult"), HtmlInputHidden)
             hdnRdlgResult = CType(e.Item.FindControl("hdnOPRadioResult"), HtmlInputHidden)
             ' The item cell is hidden under the same condition as the header cell at the end of
@@ -510,10 +487,8 @@ Partial Class Insurance_DLRemarksEntry
             End If
 
             Dim lab As String = (CType(e.Item.FindControl("hdnlab"), HtmlInputHidden).Value)
-            Dim PdDesc1 As String = (CType(e.Item.FindControl("hdnitemdesc"), HtmlInputHidden).Value)
             Dim LabResult As String = (CType(e.Item.FindControl("hdnOPLabResult"), HtmlInputHidden).Value)
             PdCode = (CType(e.Item.FindControl("hdnOPItem"), HtmlInputHidden).Value)
-            Dim soserial As String = (CType(e.Item.FindControl("hdnOPSerial"), HtmlInputHidden).Value)
 
             ' This block runs after the ProcType check above, and where it sets Visible it
             ' overrides that choice. If lab is not Y, B or N, or LabResult is neither Y nor N, the
@@ -532,7 +507,7 @@ Partial Class Insurance_DLRemarksEntry
                 End If
             ElseIf lab = "B" Then
 
-                Dim dt1 As New DataTable
+                Dim dt1 As DataTable
                 Dim multiHosp As String = objemr.GetMultihosp()
                 Dim DoCode As String = Request("DoCode")
                 Dim reg As String = Request("VisitNo")
@@ -572,8 +547,6 @@ Partial Class Insurance_DLRemarksEntry
                 End If
             End If
 
-        ElseIf e.Item.ItemIndex = 0 Then
-
         End If
 
         ' The header is checked separately because header items skip the item branch above.
@@ -585,16 +558,14 @@ Partial Class Insurance_DLRemarksEntry
         End If
     End Sub
     Protected Sub RptrIPDiagnoRemarks_ItemDataBound(sender As Object, e As System.Web.UI.WebControls.RepeaterItemEventArgs) Handles RptrIPDiagnoRemarks.ItemDataBound
-        Dim hdnprocType As New HtmlInputHidden
-        Dim hdnprocType1 As New HtmlInputHidden
-        Dim hdnDlgResult As New HtmlInputHidden
-        Dim hdnRdlgResult As New HtmlInputHidden
+        Dim hdnprocType As HtmlInputHidden
+        Dim hdnDlgResult As HtmlInputHidden
+        Dim hdnRdlgResult As HtmlInputHidden
         Dim objemr As New EClaimBLL
-        Dim dtgrid As New DataTable
+        Dim dtgrid As DataTable
 
         If e.Item.ItemType = ListItemType.Item Or e.Item.ItemType = ListItemType.AlternatingItem Then
             hdnprocType = CType(e.Item.FindControl("hdnIPProcType"), HtmlInputHidden)
-            hdnprocType1 = CType(e.Item.FindControl("hdnIPApprovalCode"), HtmlInputHidden)
             hdnDlgResult = CType(e.Item.FindControl("hdnIPLabResult"), HtmlInputHidden)
             hdnRdlgResult = CType(e.Item.FindControl("hdnIPRadioResult"), HtmlInputHidden)
             If hdnreqdoctor.Value <> "Y" Then
@@ -623,7 +594,6 @@ Partial Class Insurance_DLRemarksEntry
                 CType(e.Item.FindControl("txtIPToothNo"), HtmlTextArea).Visible = False
             End If
             Dim lab As String = (CType(e.Item.FindControl("hdnlab"), HtmlInputHidden).Value)
-            Dim PdDesc1 As String = (CType(e.Item.FindControl("hdnitemdesc"), HtmlInputHidden).Value)
             Dim LabResult As String = (CType(e.Item.FindControl("hdnIPLabResult"), HtmlInputHidden).Value)
             Dim PdCode As String = (CType(e.Item.FindControl("hdnIPItem"), HtmlInputHidden).Value)
 
@@ -641,9 +611,8 @@ Partial Class Insurance_DLRemarksEntry
                 End If
             ElseIf lab = "B" Then
 
-                Dim dt1 As New DataTable
+                Dim dt1 As DataTable
                 Dim multiHosp As String = objemr.GetMultihosp()
-                Dim DoCode As String = Request("DoCode")
                 Dim reg As String = Request("VisitNo")
                 dt1 = objemr.Getipicdcode(reg, multiHosp, Trim(CStr(Session("HoCode"))))
                 For i As Integer = 0 To dt1.Rows.Count - 1
@@ -688,8 +657,6 @@ Partial Class Insurance_DLRemarksEntry
                 CType(e.Item.FindControl("txtCptcode"), TextBox).Enabled = True
                 CType(e.Item.FindControl("txtCptcode"), TextBox).Style("border") = ""
             End If
-        ElseIf e.Item.ItemIndex = 0 Then
-
         End If
 
         If (e.Item.ItemType = ListItemType.Header) Then
@@ -701,14 +668,6 @@ Partial Class Insurance_DLRemarksEntry
     End Sub
     Protected Sub RptrIPDiagnoRemarks_ItemCommand(source As Object, e As RepeaterCommandEventArgs) Handles RptrIPDiagnoRemarks.ItemCommand
         Dim ItemIndex As Integer = e.Item.ItemIndex
-        Dim tblItem2 As New DataTable
-        Dim count As Integer = 0
-        Dim i As Integer = 0
-        Dim c As New GenFunction
-        Dim objSBL As New IpDiagnosisBLL
-        Dim obj As New DiagnosisBLL
-        Dim _genFun As New GenFunction
-        ItemIndex = e.Item.ItemIndex
         ViewState("Added") = ""
 
         Select Case e.CommandName
@@ -723,8 +682,6 @@ Partial Class Insurance_DLRemarksEntry
                     SerialNo = DirectCast(.Items(ItemIndex).FindControl("hdnIPSerial"), HtmlInputHidden).Value
                     ItemCode = DirectCast(.Items(ItemIndex).FindControl("hdnIPItem"), HtmlInputHidden).Value
                 End With
-                Url = ""
-                modes = ""
                 modes = "P"
                 If DirectCast(RptrIPDiagnoRemarks.Items(ItemIndex).FindControl("hdnIPProcType"), HtmlInputHidden).Value = "LAB" Then
                     ' The keys are in a different order and case from the OP branch. ASP.NET
@@ -756,10 +713,10 @@ Partial Class Insurance_DLRemarksEntry
                 If dptype = "P" Then
                     ' Only rows whose doctor has dptype "P" take the header doctor. If the header
                     ' is left on "Select", the literal "Select" is written.
-                    DirectCast(RptrOPDiagnoRemarks.Items(i).FindControl("hdnreqdoctor"), HtmlInputHidden).Value = ddlreqdoctor.SelectedValue.ToString()
+                    DirectCast(RptrOPDiagnoRemarks.Items(i).FindControl("hdnreqdoctor"), HtmlInputHidden).Value = ddlreqdoctor.SelectedValue
                     ' Rows with dptype "P" were bound at load with the same doctor list, so the
                     ' value is normally present in the row dropdown.
-                    DirectCast(RptrOPDiagnoRemarks.Items(i).FindControl("ddlreqdoc"), DropDownList).SelectedValue = ddlreqdoctor.SelectedValue.ToString()
+                    DirectCast(RptrOPDiagnoRemarks.Items(i).FindControl("ddlreqdoc"), DropDownList).SelectedValue = ddlreqdoctor.SelectedValue
                     DirectCast(RptrOPDiagnoRemarks.Items(i).FindControl("ddlreqdoc"), DropDownList).ToolTip = ddlreqdoctor.SelectedItem.ToString()
                 End If
 
@@ -771,8 +728,8 @@ Partial Class Insurance_DLRemarksEntry
                 hdndoc = DirectCast(RptrIPDiagnoRemarks.Items(i).FindControl("hdndoctor"), HtmlInputHidden).Value
                 Dim dptype As String = obj.GetReqDoctordptype(hdndoc)
                 If dptype = "P" Then
-                    DirectCast(RptrIPDiagnoRemarks.Items(i).FindControl("hdnreqdoctor"), HtmlInputHidden).Value = ddlreqdoctor.SelectedValue.ToString()
-                    DirectCast(RptrIPDiagnoRemarks.Items(i).FindControl("ddlreqdoc"), DropDownList).SelectedValue = ddlreqdoctor.SelectedValue.ToString()
+                    DirectCast(RptrIPDiagnoRemarks.Items(i).FindControl("hdnreqdoctor"), HtmlInputHidden).Value = ddlreqdoctor.SelectedValue
+                    DirectCast(RptrIPDiagnoRemarks.Items(i).FindControl("ddlreqdoc"), DropDownList).SelectedValue = ddlreqdoctor.SelectedValue
                     DirectCast(RptrIPDiagnoRemarks.Items(i).FindControl("ddlreqdoc"), DropDownList).ToolTip = ddlreqdoctor.SelectedItem.ToString()
                 End If
             Next

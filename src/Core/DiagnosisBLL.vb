@@ -1,5 +1,0 @@
-Namespace Cylaza.Mediware.CAS.Core
-    ''' <summary>The remarks page only creates it.</summary>
-    Public Class DiagnosisBLL
-    End Class
-End Namespace
