@@ -117,9 +117,9 @@ Partial Class Insurance_DLRemarksEntry
                     ' This takes the largest OPCEILING across the returned rows. For example, with
                     ' 120.5 and 1500 and 2 decimals, 1500 is shown as "1,500.00" under a culture
                     ' with comma grouping.
-                    Dim qtydec As Decimal = Val(dt.Compute("max(OPCEILING)", ""))
-                    If qtydec <> 0 Then
-                        lblCeil.InnerText = FormatNumber(Convert.ToDouble(qtydec), CInt(hdnDecimal.Value))
+                    Dim ceilamount As Decimal = Val(dt.Compute("max(OPCEILING)", ""))
+                    If ceilamount <> 0 Then
+                        lblCeil.InnerText = FormatNumber(Convert.ToDouble(ceilamount), CInt(hdnDecimal.Value))
                     Else
                         lblCeil.InnerText = FormatNumber(0.0, CInt(hdnDecimal.Value))
                     End If
@@ -197,7 +197,7 @@ Partial Class Insurance_DLRemarksEntry
     End Sub
     Private Sub GetIPRemarksEntry()
         Dim dt As DataTable
-        Dim dtgrid2 As DataTable
+        Dim dtnondrg As DataTable
         Dim objdgrm As New DiagnoLinkBLL
 
 
@@ -210,12 +210,12 @@ Partial Class Insurance_DLRemarksEntry
                 ' are kept only when claim > 0. Rows with a null claim fail the comparison and are
                 ' dropped.
                 dt.DefaultView.RowFilter = "claim > 0 and DrgProc='N' "
-                dtgrid2 = dt.DefaultView.ToTable()
+                dtnondrg = dt.DefaultView.ToTable()
                 dt.DefaultView.RowFilter = " DrgProc='Y' "
                 dt = dt.DefaultView.ToTable
                 ' Merge appends, so the DRG rows come first and the filtered non-DRG rows follow.
                 ' For example, DRG rows A, B plus non-DRG row C bind as A, B, C.
-                dt.Merge(dtgrid2)
+                dt.Merge(dtnondrg)
 
             End If
             ' There is no Else branch as there is in the OP list, so an empty result leaves the
@@ -284,21 +284,21 @@ Partial Class Insurance_DLRemarksEntry
 
 
                     Dim OPSerial As String = DirectCast(.Items(cnt).FindControl("hdnOPSerial"), HtmlInputHidden).Value
-                    Dim PdCode As String = DirectCast(.Items(cnt).FindControl("hdnOPActivity"), HtmlInputHidden).Value
+                    Dim ActivityId As String = DirectCast(.Items(cnt).FindControl("hdnOPActivity"), HtmlInputHidden).Value
                     Dim remarks As String = Trim(DirectCast(.Items(cnt).FindControl("txtOPRemarks"), HtmlTextArea).Value)
                     Dim modifier As String = Trim(DirectCast(.Items(cnt).FindControl("txtOPModifier"), HtmlTextArea).Value)
                     Dim ToothNo As String = Trim(DirectCast(.Items(cnt).FindControl("txtOPToothNo"), HtmlTextArea).Value)
                     Dim ApprovalCode As String = Trim(DirectCast(.Items(cnt).FindControl("txtOPApprovalCode"), HtmlInputText).Value)
                     Dim type As String = DirectCast(.Items(cnt).FindControl("hdnType"), HtmlInputHidden).Value
 
-                    Dim procdesc As String = DirectCast(.Items(cnt).FindControl("hdnOPItem"), HtmlInputHidden).Value
+                    Dim ItemCode As String = DirectCast(.Items(cnt).FindControl("hdnOPItem"), HtmlInputHidden).Value
                     ' The doctor saved is the row's hidden field, not the row dropdown.
                     ' btnrefdoctor_ServerClick writes both.
                     Dim remreqdoctor As String = DirectCast(.Items(cnt).FindControl("hdnreqdoctor"), HtmlInputHidden).Value
                     ' Rows are saved one at a time. If an exception is raised partway through, the
                     ' earlier rows stay saved, and the catch clears flag and tells the user that not
                     ' all rows were saved.
-                    chkapp = objdgrm.SaveOPRemarks(type, OPSerial, Trim(remarks), Trim(modifier), PdCode, ModuleNo, ApprovalCode, ToothNo, procdesc, Nothing, remreqdoctor)
+                    chkapp = objdgrm.SaveOPRemarks(type, OPSerial, Trim(remarks), Trim(modifier), ActivityId, ModuleNo, ApprovalCode, ToothNo, ItemCode, Nothing, remreqdoctor)
                     If chkapp = True Then
                         flag = 1
                     End If
@@ -331,23 +331,23 @@ Partial Class Insurance_DLRemarksEntry
                 For cnt = 0 To RptrIPDiagnoRemarks.Items.Count - 1
 
                     Dim IPSerial As String = DirectCast(.Items(cnt).FindControl("hdnIPSerial"), HtmlInputHidden).Value
-                    Dim PdCode As String = DirectCast(.Items(cnt).FindControl("hdnIPActivity"), HtmlInputHidden).Value
+                    Dim ActivityId As String = DirectCast(.Items(cnt).FindControl("hdnIPActivity"), HtmlInputHidden).Value
                     Dim remarks As String = Trim(DirectCast(.Items(cnt).FindControl("txtIPRemarks"), HtmlTextArea).Value)
                     Dim modifier As String = Trim(DirectCast(.Items(cnt).FindControl("txtIPModifier"), HtmlTextArea).Value)
                     Dim ToothNo As String = Trim(DirectCast(.Items(cnt).FindControl("txtIPToothNo"), HtmlTextArea).Value)
                     Dim ApprovalCode As String = Trim(DirectCast(.Items(cnt).FindControl("txtIPApprovalCode"), HtmlInputText).Value)
                     Dim type As String = DirectCast(.Items(cnt).FindControl("hdnType"), HtmlInputHidden).Value
-                    Dim procdesc As String = DirectCast(.Items(cnt).FindControl("hdnIPItem"), HtmlInputHidden).Value
+                    Dim ItemCode As String = DirectCast(.Items(cnt).FindControl("hdnIPItem"), HtmlInputHidden).Value
 
                     Dim cptcode As String = DirectCast(.Items(cnt).FindControl("txtCptcode"), TextBox).Text
                     Dim remreqdoctor As String = DirectCast(.Items(cnt).FindControl("hdnreqdoctor"), HtmlInputHidden).Value
                     _genFun.AddToLogFile("DLRemarksEntry SaveIPRemarks: " & type, Nothing, "", "")
                     ' An empty CPT code is passed as an empty string.
                     If cptcode <> "" Then
-                        chkapp = objdgrm.SaveIPRemarks(type, IPSerial, Trim(remarks), Trim(modifier), Trim(PdCode), ApprovalCode, ipno_, ModuleNo, Trim(ToothNo), procdesc, Nothing, cptcode, remreqdoctor)
+                        chkapp = objdgrm.SaveIPRemarks(type, IPSerial, Trim(remarks), Trim(modifier), Trim(ActivityId), ApprovalCode, ipno_, ModuleNo, Trim(ToothNo), ItemCode, Nothing, cptcode, remreqdoctor)
                     Else
 
-                        chkapp = objdgrm.SaveIPRemarks(type, IPSerial, Trim(remarks), Trim(modifier), Trim(PdCode), ApprovalCode, ipno_, ModuleNo, Trim(ToothNo), procdesc, Nothing, "", remreqdoctor)
+                        chkapp = objdgrm.SaveIPRemarks(type, IPSerial, Trim(remarks), Trim(modifier), Trim(ActivityId), ApprovalCode, ipno_, ModuleNo, Trim(ToothNo), ItemCode, Nothing, "", remreqdoctor)
                     End If
                     If chkapp = True Then
                         flag = 1
@@ -426,28 +426,28 @@ Partial Class Insurance_DLRemarksEntry
     Protected Sub RptrOPDiagnoRemarks_ItemDataBound(sender As Object, e As System.Web.UI.WebControls.RepeaterItemEventArgs) Handles RptrOPDiagnoRemarks.ItemDataBound
         Dim objdgrm As New DiagnoLinkBLL
         Dim hdnprocType As HtmlInputHidden
-        Dim hdnDlgResult As HtmlInputHidden
-        Dim hdnRdlgResult As HtmlInputHidden
+        Dim hdnLabResult As HtmlInputHidden
+        Dim hdnRadioResult As HtmlInputHidden
         Dim objemr As New EClaimBLL
-        Dim dtgrid As DataTable
+        Dim dtcount As DataTable
 
         If e.Item.ItemType = ListItemType.Item Or e.Item.ItemType = ListItemType.AlternatingItem Then
-            Dim dtapp As String
+            Dim appreq As String
             Dim sccode As String = (CType(e.Item.FindControl("hdnsccode"), HtmlInputHidden).Value)
             Dim PdCode As String = (CType(e.Item.FindControl("hdnOPItem"), HtmlInputHidden).Value)
             ' The approval-required label is considered only when both the service code and the
             ' procedure code are non-empty.
             If sccode <> "" And PdCode <> "" Then
 
-                dtapp = objdgrm.GetAppReq(sccode, PdCode)
+                appreq = objdgrm.GetAppReq(sccode, PdCode)
 
-                If dtapp = "Y" Then
+                If appreq = "Y" Then
                     CType(e.Item.FindControl("lblappreq"), Label).Style("display") = "normal"
                 End If
             End If
             hdnprocType = CType(e.Item.FindControl("hdnOPProcType"), HtmlInputHidden)
-            hdnDlgResult = CType(e.Item.FindControl("hdnOPLabResult"), HtmlInputHidden)
-            hdnRdlgResult = CType(e.Item.FindControl("hdnOPRadioResult"), HtmlInputHidden)
+            hdnLabResult = CType(e.Item.FindControl("hdnOPLabResult"), HtmlInputHidden)
+            hdnRadioResult = CType(e.Item.FindControl("hdnOPRadioResult"), HtmlInputHidden)
             ' The item cell is hidden under the same condition as the header cell at the end of
             ' this handler, so the columns stay aligned.
             If hdnreqdoctor.Value <> "Y" Then
@@ -455,7 +455,7 @@ Partial Class Insurance_DLRemarksEntry
             End If
 
             If hdnprocType.Value <> "" Then
-                If (hdnprocType.Value = "RADIOLOGY" And hdnRdlgResult.Value = "Y") Or (hdnprocType.Value = "LAB" And hdnDlgResult.Value = "Y") Then
+                If (hdnprocType.Value = "RADIOLOGY" And hdnRadioResult.Value = "Y") Or (hdnprocType.Value = "LAB" And hdnLabResult.Value = "Y") Then
                     CType(e.Item.FindControl("btnViewResultOP"), ImageButton).Visible = True
                 Else
                     CType(e.Item.FindControl("btnViewResultOP"), ImageButton).Visible = False
@@ -507,20 +507,20 @@ Partial Class Insurance_DLRemarksEntry
                 End If
             ElseIf lab = "B" Then
 
-                Dim dt1 As DataTable
+                Dim dticd As DataTable
                 Dim multiHosp As String = objemr.GetMultihosp()
                 Dim DoCode As String = Request("DoCode")
                 Dim reg As String = Request("VisitNo")
                 ' A missing HoCode session value becomes an empty string through CStr.
-                dt1 = objemr.GetOPIcdCode(reg, DoCode, multiHosp, Trim(CStr(Session("HoCode"))))
-                For i As Integer = 0 To dt1.Rows.Count - 1
+                dticd = objemr.GetOPIcdCode(reg, DoCode, multiHosp, Trim(CStr(Session("HoCode"))))
+                For i As Integer = 0 To dticd.Rows.Count - 1
                     ' A null ICD code becomes an empty string before the count lookup.
-                    Dim icdcode As String = CStr(IIf(IsDBNull(dt1.Rows(i)("Icd_Code")), "", dt1.Rows(i)("Icd_Code")))
-                    dtgrid = objemr.geticdcount(icdcode)
-                    If dtgrid.Rows.Count > 0 Then
-                        dtgrid.Clear()
-                        dtgrid = objemr.getprocedurecount(PdCode)
-                        If dtgrid.Rows.Count > 0 Then
+                    Dim icdcode As String = CStr(IIf(IsDBNull(dticd.Rows(i)("Icd_Code")), "", dticd.Rows(i)("Icd_Code")))
+                    dtcount = objemr.geticdcount(icdcode)
+                    If dtcount.Rows.Count > 0 Then
+                        dtcount.Clear()
+                        dtcount = objemr.getprocedurecount(PdCode)
+                        If dtcount.Rows.Count > 0 Then
                             If LabResult = "N" Then
                                 CType(e.Item.FindControl("btnViewResultOP"), ImageButton).Visible = True
                                 CType(e.Item.FindControl("btnViewResultOP"), ImageButton).CssClass = "NewButton cssBlink"
@@ -559,20 +559,20 @@ Partial Class Insurance_DLRemarksEntry
     End Sub
     Protected Sub RptrIPDiagnoRemarks_ItemDataBound(sender As Object, e As System.Web.UI.WebControls.RepeaterItemEventArgs) Handles RptrIPDiagnoRemarks.ItemDataBound
         Dim hdnprocType As HtmlInputHidden
-        Dim hdnDlgResult As HtmlInputHidden
-        Dim hdnRdlgResult As HtmlInputHidden
+        Dim hdnLabResult As HtmlInputHidden
+        Dim hdnRadioResult As HtmlInputHidden
         Dim objemr As New EClaimBLL
-        Dim dtgrid As DataTable
+        Dim dtcount As DataTable
 
         If e.Item.ItemType = ListItemType.Item Or e.Item.ItemType = ListItemType.AlternatingItem Then
             hdnprocType = CType(e.Item.FindControl("hdnIPProcType"), HtmlInputHidden)
-            hdnDlgResult = CType(e.Item.FindControl("hdnIPLabResult"), HtmlInputHidden)
-            hdnRdlgResult = CType(e.Item.FindControl("hdnIPRadioResult"), HtmlInputHidden)
+            hdnLabResult = CType(e.Item.FindControl("hdnIPLabResult"), HtmlInputHidden)
+            hdnRadioResult = CType(e.Item.FindControl("hdnIPRadioResult"), HtmlInputHidden)
             If hdnreqdoctor.Value <> "Y" Then
                 e.Item.FindControl("tdreqdoctor").Visible = False
             End If
             If hdnprocType.Value <> "" Then
-                If (hdnprocType.Value = "RADIOLOGY" And hdnRdlgResult.Value = "Y") Or (hdnprocType.Value = "LAB" And hdnDlgResult.Value = "Y") Then
+                If (hdnprocType.Value = "RADIOLOGY" And hdnRadioResult.Value = "Y") Or (hdnprocType.Value = "LAB" And hdnLabResult.Value = "Y") Then
                     CType(e.Item.FindControl("btnViewResultIP"), ImageButton).Visible = True
                 Else
                     CType(e.Item.FindControl("btnViewResultIP"), ImageButton).Visible = False
@@ -611,17 +611,17 @@ Partial Class Insurance_DLRemarksEntry
                 End If
             ElseIf lab = "B" Then
 
-                Dim dt1 As DataTable
+                Dim dticd As DataTable
                 Dim multiHosp As String = objemr.GetMultihosp()
                 Dim reg As String = Request("VisitNo")
-                dt1 = objemr.Getipicdcode(reg, multiHosp, Trim(CStr(Session("HoCode"))))
-                For i As Integer = 0 To dt1.Rows.Count - 1
-                    Dim icdcode As String = CStr(IIf(IsDBNull(dt1.Rows(i)("Icd_Code")), "", dt1.Rows(i)("Icd_Code")))
-                    dtgrid = objemr.geticdcount(icdcode)
-                    If dtgrid.Rows.Count > 0 Then
-                        dtgrid.Clear()
-                        dtgrid = objemr.getprocedurecount(PdCode)
-                        If dtgrid.Rows.Count > 0 Then
+                dticd = objemr.Getipicdcode(reg, multiHosp, Trim(CStr(Session("HoCode"))))
+                For i As Integer = 0 To dticd.Rows.Count - 1
+                    Dim icdcode As String = CStr(IIf(IsDBNull(dticd.Rows(i)("Icd_Code")), "", dticd.Rows(i)("Icd_Code")))
+                    dtcount = objemr.geticdcount(icdcode)
+                    If dtcount.Rows.Count > 0 Then
+                        dtcount.Clear()
+                        dtcount = objemr.getprocedurecount(PdCode)
+                        If dtcount.Rows.Count > 0 Then
                             If LabResult = "N" Then
                                 CType(e.Item.FindControl("btnViewResultIP"), ImageButton).Visible = True
                                 CType(e.Item.FindControl("btnViewResultIP"), ImageButton).CssClass = "NewButton cssBlink"
